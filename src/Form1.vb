@@ -52,6 +52,7 @@ Public Class Form1
     Private Sub chkFilter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFilter.CheckedChanged
 
         showFiles()
+        updateAction()
 
     End Sub
     'End of filter Check Changes
@@ -61,6 +62,7 @@ Public Class Form1
 
         If chkFilter.Checked Then
             showFiles()
+            updateAction()
         End If
 
     End Sub

@@ -83,6 +83,19 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub FilterChange_RebuildsOutputNames()
+        Open("a.txt", "b.txt", "c.jpg")
+        form.txtFilter.Text = "*.txt"
+        form.rdbtnAddBeginning.Checked = True
+        form.txtAddBeginning.Text = "new_"
+        form.txtFilter.Text = "*.jpg"
+        Assert.Equal({"new_c.jpg"}, Items(form.lstFilesOut))
+
+        form.chkFilter.Checked = False
+        Assert.Equal(Items(form.lstFiles).Select(Function(f) "new_" & f), Items(form.lstFilesOut))
+    End Sub
+
+    <Fact>
     Public Sub AddString_ToBeginningAndEnd()
         Open("a.txt", "b.txt")
         form.rdbtnAddBeginning.Checked = True
