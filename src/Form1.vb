@@ -356,7 +356,9 @@ Public Class Form1
                     newname = lstFilesOut.Items.Item(i).ToString
 
                     ' The new name is a bare file name, so the file stays in the chosen folder.
-                    My.Computer.FileSystem.RenameFile(txtDirectory.Text + "/" + oldname, newname)
+                    If newname <> oldname Then
+                        My.Computer.FileSystem.RenameFile(txtDirectory.Text + "/" + oldname, newname)
+                    End If
                 Next
             End If
 

@@ -176,4 +176,15 @@ Public Class Form1Tests
         Assert.Empty(form.lstFilesOut.Items)
     End Sub
 
+    <Fact>
+    Public Sub RenameFiles_LeavesAnUnchangedNameAsItIs()
+        Open("x1.txt", "y1.txt", "z.txt")
+        form.rdbtnReplaceSubstring.Checked = True
+        form.txtSubstring.Text = "1"
+        form.txtSubstringReplace.Text = "2"
+        Answer({"Yes", "OK"})
+        form.btnRename.PerformClick()
+        Assert.Equal({"x2.txt", "y2.txt", "z.txt"}, Files())
+    End Sub
+
 End Class
