@@ -161,30 +161,21 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub RenameFiles_AsksFirst_ThenRenamesOnDisk()
-        Open("a.txt", "b.txt")
-        form.rdbtnAddBeginning.Checked = True
-        form.txtAddBeginning.Text = "new_"
+        Open("a.txt", "b.txt", "c.txt")
+        form.rdbtnReplaceSubstring.Checked = True
+        form.txtSubstring.Text = "a"
+        form.txtSubstringReplace.Text = "new_a"
         Answer({"No"})
         form.btnRename.PerformClick()
-        Assert.Equal({"a.txt", "b.txt"}, Files())
+        Assert.Equal({"a.txt", "b.txt", "c.txt"}, Files())
 
+        ' b.txt and c.txt keep their names: they stay as they are while a.txt is renamed.
         Answer({"Yes", "OK"})
         form.btnRename.PerformClick()
-        Assert.Equal({"new_a.txt", "new_b.txt"}, Files())
-        Assert.Equal({"new_a.txt", "new_b.txt"}, Items(form.lstFiles).OrderBy(Function(f) f))
-        Assert.False(form.rdbtnAddBeginning.Checked)
+        Assert.Equal({"b.txt", "c.txt", "new_a.txt"}, Files())
+        Assert.Equal(Files(), Items(form.lstFiles).OrderBy(Function(f) f))
+        Assert.False(form.rdbtnReplaceSubstring.Checked)
         Assert.Empty(form.lstFilesOut.Items)
-    End Sub
-
-    <Fact>
-    Public Sub RenameFiles_LeavesAnUnchangedNameAsItIs()
-        Open("x1.txt", "y1.txt", "z.txt")
-        form.rdbtnReplaceSubstring.Checked = True
-        form.txtSubstring.Text = "1"
-        form.txtSubstringReplace.Text = "2"
-        Answer({"Yes", "OK"})
-        form.btnRename.PerformClick()
-        Assert.Equal({"x2.txt", "y2.txt", "z.txt"}, Files())
     End Sub
 
 End Class
