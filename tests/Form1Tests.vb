@@ -11,15 +11,16 @@ Public Class Form1Tests
         Directory.Delete(folder, True)
     End Sub
 
-    ' Makes the files, shows the form and picks the folder with Select Directory.
-    Private Sub Open(ParamArray names As String())
+    ' Makes the files, shows the form and picks the folder with Select Directory; whileOpen runs
+    ' while its dialog is open.
+    Private Sub Open(names As String(), Optional whileOpen As Action = Nothing)
         Directory.CreateDirectory(folder)
         For Each name In names
             File.WriteAllText(Path.Combine(folder, name), name)
         Next
         form.Show()
         form.txtDirectory.Text = folder
-        Answer({"OK"})
+        Answer({"OK"}, whileOpen)
         form.btnSelectDirectory.PerformClick()
     End Sub
 
@@ -60,13 +61,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub SelectDirectory_OpensAtTypedFolder_AndListsItsFiles()
-        Directory.CreateDirectory(folder)
-        File.WriteAllText(Path.Combine(folder, "a.txt"), "")
-        File.WriteAllText(Path.Combine(folder, "b.jpg"), "")
-        form.Show()
-        form.txtDirectory.Text = folder
-        Answer({"OK"}, Sub() form.txtDirectory.Text = "")
-        form.btnSelectDirectory.PerformClick()
+        Open({"a.txt", "b.jpg"}, Sub() form.txtDirectory.Text = "")
 
         Assert.Equal(folder, form.txtDirectory.Text)
         Assert.Equal({"a.txt", "b.jpg"}, Items(form.lstFiles).OrderBy(Function(f) f))
@@ -74,7 +69,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub FilterFiles_ListsMatches_AndAllWhenUnchecked()
-        Open("a.txt", "b.txt", "c.jpg")
+        Open({"a.txt", "b.txt", "c.jpg"})
         form.txtFilter.Text = "*.txt"
         Assert.Equal({"a.txt", "b.txt"}, Items(form.lstFiles).OrderBy(Function(f) f))
 
@@ -84,7 +79,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub FilterChange_RebuildsOutputNames()
-        Open("a.txt", "b.txt", "c.jpg")
+        Open({"a.txt", "b.txt", "c.jpg"})
         form.txtFilter.Text = "*.txt"
         form.rdbtnAddBeginning.Checked = True
         form.txtAddBeginning.Text = "new_"
@@ -97,7 +92,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub AddString_ToBeginningAndEnd()
-        Open("a.txt", "b.txt")
+        Open({"a.txt", "b.txt"})
         form.rdbtnAddBeginning.Checked = True
         form.txtAddBeginning.Text = "new_"
         Assert.Equal(Items(form.lstFiles).Select(Function(f) "new_" & f), Items(form.lstFilesOut))
@@ -109,7 +104,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub SubtractCharacters_FromBeginningAndEnd()
-        Open("abcdef", "ghijkl")
+        Open({"abcdef", "ghijkl"})
         form.rdbtnSubtractBeginning.Checked = True
         form.txtSubtractBeginning.Text = "x2"
         Assert.Equal("2", form.txtSubtractBeginning.Text)
@@ -130,7 +125,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ReplaceEntireString_NumbersTheHashes()
-        Open("a.txt", "b.txt", "c.txt")
+        Open({"a.txt", "b.txt", "c.txt"})
         form.rdbtnReplaceAll.Checked = True
         form.txtReplaceString.Text = "img_##.txt"
         Assert.Equal({"img_00.txt", "img_01.txt", "img_02.txt"}, Items(form.lstFilesOut))
@@ -142,7 +137,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ReplaceSubstring()
-        Open("x1.txt", "y1.txt")
+        Open({"x1.txt", "y1.txt"})
         form.rdbtnReplaceSubstring.Checked = True
         form.txtSubstring.Text = "1"
         form.txtSubstringReplace.Text = "2"
@@ -151,7 +146,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub RepeatedOutputName_SelectsEveryCopy()
-        Open("a.txt", "b.txt", "cc.txt")
+        Open({"a.txt", "b.txt", "cc.txt"})
         form.rdbtnSubtractBeginning.Checked = True
         form.txtSubtractBeginning.Text = "1"
         Assert.Equal("Repeated Output Name", form.lblStatus.Text)
@@ -161,7 +156,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub RenameFiles_AsksFirst_ThenRenamesOnDisk()
-        Open("a.txt", "b.txt", "c.txt")
+        Open({"a.txt", "b.txt", "c.txt"})
         form.rdbtnReplaceSubstring.Checked = True
         form.txtSubstring.Text = "a"
         form.txtSubstringReplace.Text = "new_a"
