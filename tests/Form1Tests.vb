@@ -22,6 +22,8 @@ Public Class Form1Tests
         form.txtDirectory.Text = folder
         Answer({"OK"}, whileOpen)
         form.btnSelectDirectory.PerformClick()
+        ' Stops here, before any rename, when another folder was picked.
+        Assert.Equal(folder, form.txtDirectory.Text)
     End Sub
 
     ' Clicks, in order, the named button of each modal dialog that opens next. whileOpen runs
@@ -62,8 +64,6 @@ Public Class Form1Tests
     <Fact>
     Public Sub SelectDirectory_OpensAtTypedFolder_AndListsItsFiles()
         Open({"a.txt", "b.jpg"}, Sub() form.txtDirectory.Text = "")
-
-        Assert.Equal(folder, form.txtDirectory.Text)
         Assert.Equal({"a.txt", "b.jpg"}, Items(form.lstFiles).OrderBy(Function(f) f))
     End Sub
 
