@@ -340,6 +340,7 @@ Public Class Form1
 
         Dim oldname As String
         Dim newname As String
+        Dim j As Integer
 
         Dim answer As Object
 
@@ -348,8 +349,17 @@ Public Class Form1
         If answer = MsgBoxResult.Yes Then
 
             ' Renaming pairs lstFiles and lstFilesOut by index, so it only runs when both lists
-            ' hold the same number of entries.
+            ' hold the same number of entries. No file is renamed when a new name is repeated or
+            ' names a file still on disk when its turn comes; listed file j before it is gone by then.
             If lstFilesOut.Items.Count = lstFiles.Items.Count Then
+                For i = 0 To lstFiles.Items.Count - 1
+                    newname = lstFilesOut.Items.Item(i).ToString
+                    j = lstFiles.Items.IndexOf(newname)
+                    If newname <> lstFiles.Items.Item(i).ToString And (lstFilesOut.Items.IndexOf(newname) <> i Or (IO.File.Exists(txtDirectory.Text + "/" + newname) And (j < 0 Or j >= i))) Then
+                        lblStatus.Text = "Repeated Output Name"
+                        Exit Sub
+                    End If
+                Next
                 For i = 0 To lstFiles.Items.Count - 1
 
                     oldname = lstFiles.Items.Item(i).ToString

@@ -152,6 +152,11 @@ Public Class Form1Tests
         Assert.Equal("Repeated Output Name", form.lblStatus.Text)
         Assert.Equal(Items(form.lstFilesOut).Where(Function(f) f = ".txt"), form.lstFilesOut.SelectedItems.Cast(Of String)())
         Assert.Equal(2, form.lstFilesOut.SelectedItems.Count)
+
+        ' Rename Files then renames nothing.
+        Answer({"Yes"})
+        form.btnRename.PerformClick()
+        Assert.Equal({"a.txt", "b.txt", "cc.txt"}, Files())
     End Sub
 
     <Fact>
@@ -163,6 +168,16 @@ Public Class Form1Tests
         Answer({"No"})
         form.btnRename.PerformClick()
         Assert.Equal({"a.txt", "b.txt", "c.txt"}, Files())
+
+        ' b.txt is on disk, though filtered out of the list, so nothing is renamed.
+        form.txtFilter.Text = "a*"
+        form.txtSubstringReplace.Text = "b"
+        Answer({"Yes"})
+        form.btnRename.PerformClick()
+        Assert.Equal({"a.txt", "b.txt", "c.txt"}, Files())
+        Assert.Equal("Repeated Output Name", form.lblStatus.Text)
+        form.txtFilter.Text = "*"
+        form.txtSubstringReplace.Text = "new_a"
 
         ' b.txt and c.txt keep their names: they stay as they are while a.txt is renamed.
         Answer({"Yes", "OK"})
