@@ -24,25 +24,25 @@ Public Class Form1
 
     'Method that Gets Files from the Directory and Filter
     Private Sub showFiles()
-        Dim filter As String
-        Dim start As String
+        Dim fileName As String
+        Dim pattern As String
 
         lstFiles.Items.Clear()
 
-        start = txtDirectory.Text + "/"
+        pattern = txtDirectory.Text + "/"
 
         If chkFilter.Checked Then
-            start = start + txtFilter.Text
+            pattern = pattern + txtFilter.Text
         Else
-            start = start + "*"
+            pattern = pattern + "*"
         End If
 
         ' Dir with a pattern starts a search and Dir() with no argument returns the next match
         ' from that same search. An empty string ends the loop.
-        filter = Dir(start)
-        While filter <> ""
-            lstFiles.Items.Add(filter)
-            filter = Dir()
+        fileName = Dir(pattern)
+        While fileName <> ""
+            lstFiles.Items.Add(fileName)
+            fileName = Dir()
         End While
 
     End Sub
