@@ -196,7 +196,7 @@ Public Class Form1
 
         Dim file As String
         Dim i As Integer
-        Dim temp As String
+        Dim replacement As String
         Dim count As Integer = 0
         Dim lstChek As ListBox
         Dim repeatName As String
@@ -266,9 +266,9 @@ Public Class Form1
         ElseIf rdbtnReplaceAll.Checked = True Then
 
             '*Get Limits for Hash Marks
-            temp = txtReplaceString.Text
-            Dim hsh1 As Integer = temp.IndexOf("#")
-            Dim hsh2 As Integer = temp.LastIndexOf("#")
+            replacement = txtReplaceString.Text
+            Dim hsh1 As Integer = replacement.IndexOf("#")
+            Dim hsh2 As Integer = replacement.LastIndexOf("#")
             ' Numbering starts at 0 on every rebuild and follows the order of lstFiles. The
             ' original names are not used.
             count = 0
@@ -279,7 +279,7 @@ Public Class Form1
                     ' Everything from the first to the last # becomes the counter, zero-padded to
                     ' that span. For example, "img_###.jpg" with count 7 gives "img_007.jpg". A
                     ' count wider than the span is not cut, so 1000 gives "img_1000.jpg".
-                    lstFilesOut.Items.Add(temp.Substring(0, hsh1) + count.ToString.PadLeft((hsh2 - hsh1) + 1, "0"c) + temp.Substring(hsh2 + 1))
+                    lstFilesOut.Items.Add(replacement.Substring(0, hsh1) + count.ToString.PadLeft((hsh2 - hsh1) + 1, "0"c) + replacement.Substring(hsh2 + 1))
                     count += 1
                 Next
             Else
